@@ -271,7 +271,7 @@ Friend Class CalcoloNormativa
             ' The frictional check uses this lengthened distance, so a slope closer than 8B
             ' can still give 1.
             Dim lambdaBeta As Double = distFondPendio + de / Math.Tan(incRad)
-            If distFondPendio + de / Math.Tan(incRad) < 8 * fondazione.B AndAlso incRad < Math.PI / 4 Then
+            If distFondPendio < 8 * fondazione.B AndAlso incRad < Math.PI / 4 Then
                 If distFondPendio + de / Math.Tan(incRad) > 8 * fondazione.B Then
                     Return 1
                 End If
