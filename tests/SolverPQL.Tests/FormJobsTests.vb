@@ -12,7 +12,7 @@ Public Class FormJobsTests
         Using timer As New Timer With {.Interval = 300}
             AddHandler timer.Tick, Sub()
                                        timer.Stop()
-                                       Dim form = DirectCast(Application.OpenForms(0), Form_Normativa)
+                                       Dim form = Application.OpenForms.OfType(Of Form_Normativa)().First(Function(f) f.Modal)
                                        testi = {form.Label1.Text, form.B_Calcola.Text, form.CB_TipoFondazione.Items(0), form.DataGridView1.Columns(0).HeaderText}
                                        form.Close()
                                    End Sub
