@@ -202,7 +202,7 @@ Friend Class CalcoloNormativa
                             Throw New Exception(Traduzione.lr(216, "Le disuguaglianze ELU/ELS non sono verificate."))
                         End If
                     Case TipoFondazione.Circolare
-                        If 1 - 2 * eB / fondazione.B < 0.3125 Then
+                        If 1 - 2 * eB / fondazione.B < 0.5625 Then
                             Throw New Exception(Traduzione.lr(216, "Le disuguaglianze ELU/ELS non sono verificate."))
                         End If
                     Case Else

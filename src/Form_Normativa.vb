@@ -414,7 +414,7 @@ Public Class Form_Normativa
 
     ''' <summary>
     ''' Any failure here propagates to ApriFileClick, including a wrong version, a truncated file,
-    ''' or a combo index outside the list. ApriFileClick then clears the form.
+    ''' or a combo index outside the list. ApriFileClick then clears the form and shows the message.
     ''' </summary>
     Private Sub Apri()
 
@@ -471,8 +471,9 @@ Public Class Form_Normativa
                     Me.Apri()
                 Catch ex As Exception
                     ' On failure the form and file name are cleared again, so no half-loaded data
-                    ' stays tied to the path. No message is shown.
+                    ' stays tied to the path, and the user is told why.
                     TSMI_Nuovi_Click(Nothing, EventArgs.Empty)
+                    MessageBox.Show(ex.Message, Traduzione.lr(194, "Errore"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If
         End Using

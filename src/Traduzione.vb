@@ -65,7 +65,7 @@ Module Traduzione
         ' The form Tag must hold a numeric ID; it is converted outside any Try.
         translateControls(frm.Controls)
         'translate titolo maschera
-        frm.Text = lr(CInt(frm.Tag))
+        frm.Text = lr(CInt(frm.Tag), frm.Text)
     End Sub
 
     Public Sub translateControls(ByRef controls As Control.ControlCollection)

@@ -53,8 +53,8 @@ Public Class CalcoloNormativaTests
     <Fact>
     Sub ELU_ELS_thresholds_by_action_type_and_foundation_type()
         ' 1 − 2eB/B (the rectangle's product, with eL = 0) must reach: transient and accidental
-        ' 1/15, characteristic 1/2, quasi-permanent 2/3; for the circle 0.075, 0.3125 and 0.75.
-        For Each caso In {(TipoAzioni.Transitoria, 1 / 15, 0.075), (TipoAzioni.Caratteristica, 0.5, 0.3125),
+        ' 1/15, characteristic 1/2, quasi-permanent 2/3; for the circle 0.075, 0.5625 and 0.75.
+        For Each caso In {(TipoAzioni.Transitoria, 1 / 15, 0.075), (TipoAzioni.Caratteristica, 0.5, 0.5625),
                           (TipoAzioni.QuasiPermanente, 2 / 3, 0.75), (TipoAzioni.Accidentale, 1 / 15, 0.075)}
             For Each tipo In {TipoFondazione.Nastriforme, TipoFondazione.Rettangolare, TipoFondazione.Circolare}
                 Dim soglia = If(tipo = TipoFondazione.Circolare, caso.Item3, caso.Item2)
