@@ -254,11 +254,11 @@ Friend Class CalcoloNormativa
         Dim phiRad As Double = sPiano.Phi / 180 * Math.PI
         Dim incRad As Double = inclPendio / 180 * Math.PI
 
-        ' A flat ground surface or a slope further than 8B gives no reduction.
+        ' A flat ground surface or a slope 8B or further away gives no reduction.
         If incRad = 0 Then
             Return 1
         End If
-        If distFondPendio > 8 * fondazione.B Then
+        If distFondPendio >= 8 * fondazione.B Then
             Return 1
         End If
 
@@ -280,7 +280,7 @@ Friend Class CalcoloNormativa
 
         ElseIf phiRad > 0 AndAlso sPiano.C > 0 Then
             Dim iBetaCoer As Double = iBetaCoerenti(incRad, distFondPendio, fondazione.B)
-            Dim iBetaFrot As Double = iBetaFrottant(incRad, distFondPendio, fondazione.B, de)
+            Dim iBetaFrot As Double = If(distFondPendio + de / Math.Tan(incRad) > 8 * fondazione.B, 1, iBetaFrottant(incRad, distFondPendio, fondazione.B, de))
             ' Weight 1 − e^(−0.6c/(γ'·B·tanφ)) moves from the frictional factor when c is near
             ' 0 towards the cohesive factor as c grows.
             Return iBetaFrot + (iBetaCoer - iBetaFrot) * (1 - Math.Pow(Math.E, (-0.6 * sPiano.C) / (gammaEf * fondazione.B * Math.Tan(phiRad))))

@@ -75,11 +75,15 @@ Public Class CalcoloNormativaTests
         Assert.Equal(0.4444, Calcolo(Nastro(), inclinata, coesivi).Calcola().iDelta, 4) ' (2/3)²
         ' Frictional: 1 where d + De/tanβ reaches 8B, even with d under 8B; at β = 20°, d = 2:
         ' 1 − 0.9 tanβ (2 − tanβ)(1 − (2 + De/tanβ)/8)² = 0.878.
-        For Each caso In {(5.0, 2.0, 1.0), (20, 7.9, 1), (20, 9, 1), (20, 2, 0.878)}
+        For Each caso In {(5.0, 2.0, 1.0), (20, 7.9, 1), (20, 8, 1), (20, 9, 1), (20, 2, 0.878)}
             Assert.Equal(caso.Item3, Calcolo(Nastro(), centrata, dist:=caso.Item2, incl:=caso.Item1).Calcola().iBeta, 3)
         Next
         ' Cohesive: 1 − (β/π)(1 − d/8B)², so β = 30° at d = 0 gives 5/6.
         Assert.Equal(0.833, Calcolo(Nastro(), centrata, coesivi, dist:=0, incl:=30).Calcola().iBeta, 3)
+        ' Mixed (c 10, φ 30°): the frictional part is 1 as above, so β = 5°, d = 2 gives
+        ' 1 − (1 − 0.984375)(1 − e^(−0.6 · 10/(18 tan 30°))).
+        Dim misti = New List(Of Strato) From {New Strato(2, 10, 1, 18, 20, 30, 10), New Strato(6, 20, 2, 19, 21, 30, 10)}
+        Assert.Equal(0.993, Calcolo(Nastro(), centrata, misti, dist:=2, incl:=5).Calcola().iBeta, 3)
     End Sub
 
     <Fact>
