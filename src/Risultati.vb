@@ -12,7 +12,7 @@ Public Class Risultati
     Public kpKc As Double
     Public de As Double
     Public iE As Double
-    Public a1 As Double
+    Public areaEf As Double
     Public iDelta As Double
     Public iBeta As Double
     Public qNet As Double
@@ -26,10 +26,10 @@ Public Class Risultati
     ''' follow this list.
     ''' </summary>
     Public Sub New(eB As Double, eL As Double, hr As Double, plEqcE As Double, de As Double, kpKc As Double,
-                   iE As Double, a1 As Double, iDelta As Double, iBeta As Double,
+                   iE As Double, areaEf As Double, iDelta As Double, iBeta As Double,
                    qNet As Double, r0 As Double, gammaRv As Double, rvd As Double, verificato As Boolean)
         Me.eB = eB : Me.eL = eL : Me.hr = hr : Me.plEqcE = plEqcE : Me.de = de : Me.kpKc = kpKc
-        Me.iE = iE : Me.a1 = a1 : Me.iDelta = iDelta : Me.iBeta = iBeta
+        Me.iE = iE : Me.areaEf = areaEf : Me.iDelta = iDelta : Me.iBeta = iBeta
         Me.qNet = qNet : Me.r0 = r0
         Me.gammaRv = gammaRv : Me.rvd = rvd
         Me.verificato = verificato
