@@ -25,7 +25,7 @@ Partial Class Form_Normativa
         Me.components = New System.ComponentModel.Container()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.Label29 = New System.Windows.Forms.Label()
-        Me.TB_Ml = New System.Windows.Forms.Label()
+        Me.L_Mdl = New System.Windows.Forms.Label()
         Me.Label31 = New System.Windows.Forms.Label()
         Me.TB_Mdl = New System.Windows.Forms.TextBox()
         Me.Label17 = New System.Windows.Forms.Label()
@@ -175,14 +175,14 @@ Partial Class Form_Normativa
         Me.Label29.TabIndex = 41
         Me.Label29.Text = "kN•m"
         '
-        'TB_Ml
+        'L_Mdl
         '
-        Me.TB_Ml.AutoSize = True
-        Me.TB_Ml.Location = New System.Drawing.Point(505, 192)
-        Me.TB_Ml.Name = "TB_Ml"
-        Me.TB_Ml.Size = New System.Drawing.Size(27, 13)
-        Me.TB_Ml.TabIndex = 40
-        Me.TB_Ml.Text = "Mdl"
+        Me.L_Mdl.AutoSize = True
+        Me.L_Mdl.Location = New System.Drawing.Point(505, 192)
+        Me.L_Mdl.Name = "L_Mdl"
+        Me.L_Mdl.Size = New System.Drawing.Size(27, 13)
+        Me.L_Mdl.TabIndex = 40
+        Me.L_Mdl.Text = "Mdl"
         '
         'Label31
         '
@@ -1334,7 +1334,7 @@ Partial Class Form_Normativa
         Me.Controls.Add(Me.Label32)
         Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.Label30)
-        Me.Controls.Add(Me.TB_Ml)
+        Me.Controls.Add(Me.L_Mdl)
         Me.Controls.Add(Me.Label31)
         Me.Controls.Add(Me.TB_Mdl)
         Me.Controls.Add(Me.Label1)
@@ -1416,7 +1416,7 @@ Partial Class Form_Normativa
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents TB_B As System.Windows.Forms.TextBox
     Friend WithEvents Label29 As System.Windows.Forms.Label
-    Friend WithEvents TB_Ml As System.Windows.Forms.Label
+    Friend WithEvents L_Mdl As System.Windows.Forms.Label
     Friend WithEvents Label31 As System.Windows.Forms.Label
     Friend WithEvents TB_Mdl As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label

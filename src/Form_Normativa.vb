@@ -519,7 +519,7 @@ Public Class Form_Normativa
         relazione.AppendLine(String.Format(template, Me.Label25.Text, Me.Label24.Text, Me.TB_Hdb.Text, Me.L_um_hdb.Text))
         relazione.AppendLine(String.Format(template, Me.Label22.Text, Me.Label21.Text, Me.TB_Hdl.Text, Me.L_um_hdl.Text))
         relazione.AppendLine(String.Format(template, Me.Label19.Text, Me.Label18.Text, Me.TB_Mdb.Text, Me.Label17.Text))
-        relazione.AppendLine(String.Format(template, Me.Label31.Text, Me.TB_Ml.Text, Me.TB_Mdl.Text, Me.Label29.Text))
+        relazione.AppendLine(String.Format(template, Me.Label31.Text, Me.L_Mdl.Text, Me.TB_Mdl.Text, Me.Label29.Text))
 
         'ALTRI VALORI
 
