@@ -364,7 +364,7 @@ Friend Class CalcoloNormativa
     ''' <summary>
     ''' Example: δ = 30° gives (1 − 1/3)² = 0.444.
     ''' </summary>
-    Private Shared Function iDeltaCoerenti(deltaD) As Double
+    Private Shared Function iDeltaCoerenti(deltaD As Double) As Double
 
         Return Math.Pow((1 - 2 * deltaD / Math.PI), 2)
 

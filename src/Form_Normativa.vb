@@ -9,7 +9,7 @@ Public Class Form_Normativa
     ''' <summary>
     ''' The same extension is used in both the save and open filters.
     ''' </summary>
-    Private fileExt As Object = ".pql"
+    Private fileExt As String = ".pql"
     Private _activeDocument As String
     Public Property ActiveDocument As String
         Get
@@ -433,7 +433,7 @@ Public Class Form_Normativa
             Dim catTerreno As CategorieTerreno = reader.ReadInt32
             Dim distFondPendio As Double = reader.ReadDouble
             Dim inclPendio As Double = reader.ReadDouble
-            Dim inFalda As Double = reader.ReadBoolean
+            Dim inFalda As Boolean = reader.ReadBoolean
 
             Dim stratigrafia = New List(Of Strato)
             Dim nStrati As Integer = reader.ReadInt32
