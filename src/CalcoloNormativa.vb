@@ -272,7 +272,7 @@ Friend Class CalcoloNormativa
             ' can still give 1.
             Dim lambdaBeta As Double = distFondPendio + de / Math.Tan(incRad)
             If distFondPendio < 8 * fondazione.B AndAlso incRad < Math.PI / 4 Then
-                If distFondPendio + de / Math.Tan(incRad) > 8 * fondazione.B Then
+                If lambdaBeta > 8 * fondazione.B Then
                     Return 1
                 End If
                 Return iBetaFrottant(incRad, distFondPendio, fondazione.B, de)
@@ -322,18 +322,17 @@ Friend Class CalcoloNormativa
         Dim sPiano As Strato = CercaStratoPianoPosa(fondazione.D, stratigrafia)
         Dim gammaEf As Double = If(InFalda, sPiano.GammaSaturo - PesoAcqua, sPiano.Gamma)
         Dim phiD As Double = sPiano.Phi / 180 * Math.PI
-        Dim sDelta As Strato = sPiano
 
-        If phiD = 0 AndAlso sDelta.C > 0 Then
+        If phiD = 0 AndAlso sPiano.C > 0 Then
             Return iDeltaCoerenti(deltaD)
-        ElseIf phiD > 0 AndAlso sDelta.C = 0 Then
+        ElseIf phiD > 0 AndAlso sPiano.C = 0 Then
             Return iDeltaFrottant(deltaD, fondazione, de)
-        ElseIf phiD > 0 AndAlso sDelta.C > 0 Then
+        ElseIf phiD > 0 AndAlso sPiano.C > 0 Then
             Dim iDelCoe As Double = iDeltaCoerenti(deltaD)
             Dim iDelFro As Double = iDeltaFrottant(deltaD, fondazione, de)
             ' Same blend of frictional and cohesive factors as the slope factor, with the same
             ' weight.
-            Return iDelFro + (iDelCoe - iDelFro) * (1 - Math.Pow(Math.E, (-0.6 * sDelta.C) / (gammaEf * fondazione.B * Math.Tan(phiD))))
+            Return iDelFro + (iDelCoe - iDelFro) * (1 - Math.Pow(Math.E, (-0.6 * sPiano.C) / (gammaEf * fondazione.B * Math.Tan(phiD))))
         End If
 
         If deltaD < Math.PI / 4 Then
@@ -412,8 +411,7 @@ Friend Class CalcoloNormativa
             Case TipoFondazione.Nastriforme
 
                 FattoriCategoriaTerreno(categoriaTerreno, metodo, 0, aCK0, bCK, cCK, kp0)
-                Dim kpblNast As Double = CalcolaKpbl(fondazione.B, de, aCK0, bCK, cCK, kp0)
-                Return kpblNast
+                Return CalcolaKpbl(fondazione.B, de, aCK0, bCK, cCK, kp0)
 
             Case TipoFondazione.Rettangolare
 
@@ -434,8 +432,7 @@ Friend Class CalcoloNormativa
 
                 Dim aC1 As Double, bC1 As Double, cC1 As Double, kpC1 As Double
                 FattoriCategoriaTerreno(categoriaTerreno, metodo, 1, aC1, bC1, cC1, kpC1)
-                Dim kpbl As Double = CalcolaKpbl(fondazione.B, de, aC1, bC1, cC1, kpC1)
-                Return kpbl
+                Return CalcolaKpbl(fondazione.B, de, aC1, bC1, cC1, kpC1)
 
         End Select
 

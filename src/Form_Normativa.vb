@@ -621,7 +621,6 @@ Public Class Form_Normativa
     End Sub
 
     Private Sub HelpToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpToolStripMenuItem.Click
-        Dim dllModule As System.Reflection.Module = Assembly.GetExecutingAssembly().ManifestModule
         ' Lowercased, so language "FR" gives the path ending in "/fr".
         Dim helpUrl As String = ("https://help.vendor.example/plugin/pql/" & Traduzione.CurrentLanguage).ToLower()
         ' If the page for the current language does not answer, the English help page is opened
