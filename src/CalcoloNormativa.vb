@@ -422,11 +422,11 @@ Friend Class CalcoloNormativa
                 FattoriCategoriaTerreno(categoriaTerreno, metodo, 0, aK0, bK, cK, kpK0)
 
                 Dim kpblSq As Double = CalcolaKpbl(fondazione.B, de, aC1, bC, cC, kpC1)
-                Dim kpblRet As Double = CalcolaKpbl(fondazione.B, de, aK0, bK, cK, kpK0)
+                Dim kpblNast As Double = CalcolaKpbl(fondazione.B, de, aK0, bK, cK, kpK0)
 
                 ' Linear between the strip factor (B/L near 0) and the square factor (B/L =
                 ' 1). B/L = 0.5 gives their average.
-                Return kpblRet * (1 - (fondazione.B / fondazione.L)) + kpblSq * fondazione.B / fondazione.L
+                Return kpblNast * (1 - (fondazione.B / fondazione.L)) + kpblSq * fondazione.B / fondazione.L
 
             Case Else
 
