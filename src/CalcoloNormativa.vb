@@ -102,7 +102,7 @@ Friend Class CalcoloNormativa
         ' Calcolo del fattore di inclinazione risultante
         Dim iDelta As Double = CalcolaIDelta(Fondazione, Stratigrafia, Azioni, de)
 
-        ' Calcolo del fattore di forma
+        ' Calcolo del fattore di riduzione per la prossimità del pendio
         Dim iBeta As Double = CalcolaIBeta(Fondazione, Stratigrafia, de, DistFondPendio, InclPendio, InFalda)
 
         ' Calcolo di qL

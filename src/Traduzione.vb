@@ -129,10 +129,10 @@ Module Traduzione
     Public Sub translateMenu(ByVal menu As MenuStrip)
 
         ' Only top items and their direct dropdown items are translated.
-        For Each Items As ToolStripMenuItem In menu.Items
-            translateCore(Items)
-            For Each Item In Items.DropDownItems
-                translateCore(Item)
+        For Each menuItem As ToolStripMenuItem In menu.Items
+            translateCore(menuItem)
+            For Each subItem In menuItem.DropDownItems
+                translateCore(subItem)
             Next
         Next
 
