@@ -262,15 +262,16 @@ Friend Class CalcoloNormativa
             Return 1
         End If
 
+        ' The frictional factor uses this lengthened distance, so a slope closer than 8B can
+        ' still give 1.
+        Dim lambdaBeta As Double = distFondPendio + de / Math.Tan(incRad)
+
         If phiRad = 0 AndAlso sPiano.C > 0 Then
             If distFondPendio < 8 * fondazione.B AndAlso incRad < Math.PI / 4 Then
                 Return iBetaCoerenti(incRad, distFondPendio, fondazione.B)
             End If
 
         ElseIf phiRad > 0 AndAlso sPiano.C = 0 Then
-            ' The frictional check uses this lengthened distance, so a slope closer than 8B
-            ' can still give 1.
-            Dim lambdaBeta As Double = distFondPendio + de / Math.Tan(incRad)
             If distFondPendio < 8 * fondazione.B AndAlso incRad < Math.PI / 4 Then
                 If lambdaBeta > 8 * fondazione.B Then
                     Return 1
@@ -280,7 +281,7 @@ Friend Class CalcoloNormativa
 
         ElseIf phiRad > 0 AndAlso sPiano.C > 0 Then
             Dim iBetaCoer As Double = iBetaCoerenti(incRad, distFondPendio, fondazione.B)
-            Dim iBetaFrot As Double = If(distFondPendio + de / Math.Tan(incRad) > 8 * fondazione.B, 1, iBetaFrottant(incRad, distFondPendio, fondazione.B, de))
+            Dim iBetaFrot As Double = If(lambdaBeta > 8 * fondazione.B, 1, iBetaFrottant(incRad, distFondPendio, fondazione.B, de))
             ' Weight 1 − e^(−0.6c/(γ'·B·tanφ)) moves from the frictional factor when c is near
             ' 0 towards the cohesive factor as c grows.
             Return iBetaFrot + (iBetaCoer - iBetaFrot) * (1 - Math.Pow(Math.E, (-0.6 * sPiano.C) / (gammaEf * fondazione.B * Math.Tan(phiRad))))
