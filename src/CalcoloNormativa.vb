@@ -267,12 +267,12 @@ Friend Class CalcoloNormativa
         Dim lambdaBeta As Double = distFondPendio + de / Math.Tan(incRad)
 
         If phiRad = 0 AndAlso sPiano.C > 0 Then
-            If distFondPendio < 8 * fondazione.B AndAlso incRad < Math.PI / 4 Then
+            If incRad < Math.PI / 4 Then
                 Return iBetaCoerenti(incRad, distFondPendio, fondazione.B)
             End If
 
         ElseIf phiRad > 0 AndAlso sPiano.C = 0 Then
-            If distFondPendio < 8 * fondazione.B AndAlso incRad < Math.PI / 4 Then
+            If incRad < Math.PI / 4 Then
                 If lambdaBeta > 8 * fondazione.B Then
                     Return 1
                 End If
